@@ -1,0 +1,3 @@
+Public Class DiskSelectDlg
+
+End Class
