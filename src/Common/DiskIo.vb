@@ -33,7 +33,7 @@ Namespace Common
         ''' <returns>0:Success, -12:No device, -1:Failure</returns>
         ''' <remarks></remarks>
         Public Function DiskFormat(ByVal hWnd As IntPtr, ByVal Drive As String) As Integer
-            If Drive = String.Empty OrElse Not IO.Directory.Exists(Drive) Then
+            If Not IO.Directory.Exists(Drive) Then
                 Return -12
             End If
 

@@ -43,7 +43,7 @@ Namespace Common
         ''' <returns>0:Success, -12:No device, -1:Failure</returns>
         ''' <remarks></remarks>
         Public Function GetParameter(ByVal Disk As String, ByRef Prm As Parameter) As Integer
-            If Disk = String.Empty OrElse Not IO.Directory.Exists(Disk) Then
+            If Not IO.Directory.Exists(Disk) Then
                 Return -12
             End If
 
@@ -89,7 +89,7 @@ Namespace Common
         ''' <returns>0:Success, -12:No device, -1:Failure</returns>
         ''' <remarks></remarks>
         Public Function SetParameter(ByVal Disk As String, ByVal Prm As Parameter, ByVal Mode As Integer) As Integer
-            If Disk = String.Empty OrElse Not IO.Directory.Exists(Disk) Then
+            If Not IO.Directory.Exists(Disk) Then
                 Return -12
             End If
 
