@@ -4,9 +4,13 @@ Public Class MainFormTests
         GetType(MainForm).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, Args)
     End Sub
 
-    Private Shared Function Indexes(ByVal Form As MainForm) As Integer()
+    Private Shared Function Combos(ByVal Form As MainForm) As ComboBox()
         Return {Form.cbBaudrate, Form.cbLenParity, Form.cbDecimalPoint, Form.cbLineData, Form.cbMode, Form.cbIntvTime, _
-                Form.cbCalendarType, Form.cbDateOrder, Form.cbRecordingMode, Form.cbShipCountry}.Select(Function(c) c.SelectedIndex).ToArray()
+                Form.cbCalendarType, Form.cbDateOrder, Form.cbRecordingMode, Form.cbShipCountry}
+    End Function
+
+    Private Shared Function Indexes(ByVal Form As MainForm) As Integer()
+        Return Combos(Form).Select(Function(c) c.SelectedIndex).ToArray()
     End Function
 
     <Fact>
@@ -39,8 +43,7 @@ Public Class MainFormTests
         Using Form As New MainForm
             Form.InitControlValue()
             Dim Defaults As Integer() = Indexes(Form)
-            For Each Combo As ComboBox In {Form.cbBaudrate, Form.cbLenParity, Form.cbDecimalPoint, Form.cbLineData, Form.cbMode, _
-                                           Form.cbIntvTime, Form.cbCalendarType, Form.cbDateOrder, Form.cbRecordingMode, Form.cbShipCountry}
+            For Each Combo As ComboBox In Combos(Form)
                 Combo.SelectedIndex = Combo.Items.Count - 1 - Combo.SelectedIndex
             Next
             Form.rbtnTimeManual.Checked = True
