@@ -253,6 +253,7 @@ Public Class MainForm
 
         'Operation mode
         Dim Mode As Integer = 0
+        If My.Application.CommandLineArgs.Contains("/maintenance") Then Mode = 1
         ' picbLogo_Paint reads Logo, so it is loaded here before the form is first painted.
         Logo = My.Resources.AND_logo_Blue
 

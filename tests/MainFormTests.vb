@@ -1,7 +1,9 @@
 Public Class MainFormTests
 
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
     Private Shared Sub CallPrivate(ByVal Form As MainForm, ByVal Name As String, ByVal ParamArray Args As Object())
-        GetType(MainForm).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, Args)
+        GetType(MainForm).GetMethod(Name, Hidden).Invoke(Form, Args)
     End Sub
 
     Private Shared Function Combos(ByVal Form As MainForm) As ComboBox()
@@ -58,6 +60,19 @@ Public Class MainFormTests
             Assert.True(Form.chkbBuzzer.Checked)
             Assert.True(Form.chkbOtherCompany.Checked)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub MaintenanceArgumentStartsMaintenanceMode()
+        Dim CommandLine As Reflection.PropertyInfo = GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Hidden)
+        For Each Mode As Integer In {0, 1}
+            Dim Args As String() = If(Mode = 1, {"/maintenance"}, {"/other"})
+            CommandLine.SetValue(Global.SOLTAVEX.My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)(Args))
+            Using Form As New MainForm
+                CallPrivate(Form, "MainForm_Load", Form, EventArgs.Empty)
+                Assert.Equal(Mode, GetType(MainForm).GetField("MaintenanceMode", Hidden).GetValue(Form))
+            End Using
+        Next
     End Sub
 
 End Class
