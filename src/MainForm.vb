@@ -362,7 +362,7 @@ Public Class MainForm
         ' dates to 2000 through 2099.
         If dt.Year < MIN_YEAR Then
             prm.Year = 0
-        ElseIf prm.Year > MAX_YEAR Then
+        ElseIf dt.Year > MAX_YEAR Then
             prm.Year = 99
         Else
             prm.Year = CByte(dt.Year - BIAS_YEAR)
