@@ -382,12 +382,12 @@ Public Class MainForm
     End Sub
 
     Private Sub picbLogo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picbLogo.Paint
-        Dim iat As New Imaging.ImageAttributes
-        ' The top-left pixel's colour becomes transparent throughout the logo.
-        iat.SetColorKey(Me.Logo.GetPixel(0, 0), Me.Logo.GetPixel(0, 0))
-        e.Graphics.DrawImage(Me.Logo, New Rectangle(0, 0, Me.Logo.Width, Me.Logo.Height), 0, 0, _
-            Me.Logo.Width, Me.Logo.Height, GraphicsUnit.Pixel, iat)
-
+        Using iat As New Imaging.ImageAttributes
+            ' The top-left pixel's colour becomes transparent throughout the logo.
+            iat.SetColorKey(Me.Logo.GetPixel(0, 0), Me.Logo.GetPixel(0, 0))
+            e.Graphics.DrawImage(Me.Logo, New Rectangle(0, 0, Me.Logo.Width, Me.Logo.Height), 0, 0, _
+                Me.Logo.Width, Me.Logo.Height, GraphicsUnit.Pixel, iat)
+        End Using
     End Sub
 
     Private Sub btnFmt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFmt.Click
